@@ -22,8 +22,11 @@ fi
 case "$1" in
   test)
     dotnet build tests/Tests.vbproj -nologo -v q
-    runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/*/tools | tail -1)
-    mono "$runner/nunit3-console.exe" tests/bin/Debug/net48/Tests.dll --noresult "${@:2}" </dev/null ;;
+    cp "$out/libuser32.so" tests/bin/Debug/net48/
+    # A fresh copy of the runner: the program's files (ini, fdata, sys) go beside its agent.
+    rm -rf tests/bin/runner
+    cp -r ~/.nuget/packages/nunit.consolerunner/3.16.3/tools tests/bin/runner
+    mono tests/bin/runner/nunit3-console.exe tests/bin/Debug/net48/Tests.dll --noresult "${@:2}" </dev/null ;;
   start)
     cd "$out" && mono AutoPaste.exe "${@:2}" </dev/null ;;
   *) echo "usage: $0 test|start [z_F_main]"; exit 2 ;;

@@ -91,19 +91,55 @@ static char *value_of(const char *line, const char *key, char *tmp, size_t size)
     return trim(eq + 1);
 }
 
+/* Copies s (UTF-8) into buf, cutting at a character boundary when it doesn't fit. */
 static int copy_out(const char *s, char *buf, int size)
 {
     int l;
     if (!buf || size <= 0) return 0;
     l = (int)strlen(s);
-    if (l > size - 1) l = size - 1;
+    if (l > size - 1) {
+        l = size - 1;
+        while (l > 0 && ((unsigned char)s[l] & 0xC0) == 0x80) l--;
+    }
     memcpy(buf, s, l);
     buf[l] = 0;
     return l;
 }
 
+/*
+ * Mono hands a VB Declare's ByVal String over as a writable buffer and, on return, reads it back
+ * as UTF-8 of as many bytes as the string has characters, which fails in the middle of a
+ * multi-byte character. The input strings are the callers' own copies, unused after the call:
+ * their non-ASCII bytes are blanked so that the read-back succeeds.
+ */
+static void release(const char *s)
+{
+    char *c;
+    for (c = (char *)s; c && *c; c++)
+        if ((unsigned char)*c >= 0x80) *c = '?';
+}
+
+static int get_string(const char *app, const char *key, const char *def,
+                      char *buf, int size, const char *file);
+static int write_string(const char *app, const char *key, const char *value, const char *file);
+
 int GetPrivateProfileStringA(const char *app, const char *key, const char *def,
                              char *buf, int size, const char *file)
+{
+    int r = get_string(app, key, def, buf, size, file);
+    release(app); release(key); release(def); release(file);
+    return r;
+}
+
+int WritePrivateProfileStringA(const char *app, const char *key, const char *value, const char *file)
+{
+    int r = write_string(app, key, value, file);
+    release(app); release(key); release(value); release(file);
+    return r;
+}
+
+static int get_string(const char *app, const char *key, const char *def,
+                      char *buf, int size, const char *file)
 {
     char *path, **lines, tmp[8192], *v;
     int n, i, in = 0, r = -1;
@@ -122,7 +158,7 @@ int GetPrivateProfileStringA(const char *app, const char *key, const char *def,
     return r >= 0 ? r : copy_out(def, buf, size);
 }
 
-int WritePrivateProfileStringA(const char *app, const char *key, const char *value, const char *file)
+static int write_string(const char *app, const char *key, const char *value, const char *file)
 {
     char *path, **lines, tmp[8192];
     int n, i, in = 0, sec_end = -1, found = -1;
@@ -164,15 +200,18 @@ static Display *dpy(void)
     return d;
 }
 
-/* The top-level window (child of the root) that holds the input focus. */
+/* The top-level window (child of the root) that holds the input focus. With no window manager
+ * the focus is PointerRoot: keys go to the window under the pointer, and that one is returned. */
 int64_t GetForegroundWindow(void)
 {
     Display *d = dpy();
     Window w, root, parent, *children;
-    unsigned int nc;
-    int revert;
+    unsigned int nc, mask;
+    int revert, x, y;
     if (!d) return 0;
     XGetInputFocus(d, &w, &revert);
+    if (w == PointerRoot)
+        XQueryPointer(d, DefaultRootWindow(d), &root, &w, &x, &y, &x, &y, &mask);
     if (w == None || w == PointerRoot) return 0;
     for (;;) {
         if (!XQueryTree(d, w, &root, &parent, &children, &nc)) return 0;
