@@ -25,6 +25,10 @@ Public Class z_F_msgb
         Dim Button_d_w1 As Integer = 120
         ' The check-box result starts False on every showing.
         z_M_msgb.Eb_cb1_r = False
+        ' So do the arming and the click stop: an arming left from a message answered by a click
+        ' would let a pass answer this one before its delay.
+        z_M_msgb.button_enable = 0
+        z_M_msgb.cl_stop = False
 
         ' Eb_num 0 means one button, and closing resets it to 0.
         If z_M_msgb.Eb_num = 0 Then

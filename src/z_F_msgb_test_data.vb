@@ -519,7 +519,7 @@ Public Class z_F_msgb_test_data
     End Sub
 
     Private Sub CB_Clickless_bn_CheckedChanged(sender As Object, e As EventArgs) Handles CB_Clickless_bn.CheckedChanged
-
+        puti("CB_Clickless_bn", CB_Clickless_bn.Checked)
     End Sub
 
     Private Sub TB_Clickless_tim_TextChanged(sender As Object, e As EventArgs) Handles TB_Clickless_tim.TextChanged

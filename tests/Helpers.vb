@@ -26,23 +26,41 @@ Module Helpers
 
     ''' <summary>Clicks the button with this text (a message's OK, NG, はい ...).</summary>
     Public Function Press(text As String) As Action(Of Form)
-        Return Sub(f) FindButton(f, text).PerformClick()
+        Return Sub(f)
+                   Dim b = FindButton(f, text)
+                   If b Is Nothing Then Shown.Add("NO BUTTON " & text) : f.Close() Else b.PerformClick()
+               End Sub
     End Function
 
     ''' <summary>Types into the dialog's text box, then clicks the button.</summary>
     Public Function TypeAndPress(typed As String, text As String) As Action(Of Form)
         Return Sub(f)
                    Find(Of TextBox)(f).Text = typed
-                   FindButton(f, text).PerformClick()
+                   Press(text)(f)
                End Sub
     End Function
 
+    Private unanswered As Integer
+
     Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) AndAlso answers.Count = 0 Then
+                ' A message that the test didn't expect is closed after 5 s, so the test fails.
+                unanswered += 1
+                If unanswered > 100 Then
+                    Shown.Add("UNANSWERED: " & DialogText(f))
+                    Console.WriteLine("UNANSWERED: " & DialogText(f))
+                    unanswered = 0
+                    f.Close()
+                End If
+            End If
             If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) AndAlso answers.Count > 0 Then
+                unanswered = 0
                 handled.Add(f)
                 Shown.Add(DialogText(f))
-                answers.Dequeue()(f)
+                ' Run after this tick, so that a message that the answer opens is answered too.
+                Dim act = answers.Dequeue()
+                f.BeginInvoke(New Action(Sub() act(f)))
             End If
         Next
     End Sub
@@ -110,6 +128,9 @@ Module Helpers
         Next
         answers.Clear()
         Shown.Clear()
+        ' The message box mode is the program's own global: back to its start value.
+        Auto_Paste.z_M_msgb.Exact_mbs = False
+        Auto_Paste.z_M_msgb.Exact_cll = False
         Pump(50)
     End Sub
 End Module
