@@ -16,7 +16,6 @@ Public Class FM_AC
         On Error GoTo jump
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
         z_F_ac_main.Visible = False
-        Me.ShowInTaskbar = False
 
         L_gn.Text = gr_n
         NUD_log.Minimum = minlog_n

@@ -156,7 +156,7 @@ ERR_Detail:
                 Clipboard.SetText(CB_AC.Text)
             End If
 
-            If Not INI_D(3) Then
+            If Not CBool(INI_D(3)) Then
                 T_ADD()
                 If Not CB_acstop.Checked Then
                     AUTO_CONP()

@@ -10,7 +10,6 @@ Public Class z_F_ac_mgn
     Private Sub F_ac_mgn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         On Error Resume Next
         Me.FormBorderStyle = FormBorderStyle.FixedSingle
-        Me.ShowInTaskbar = False
         ' Four digits at most: z_F_ac_mgse reads the No. back from the first four characters.
         NUD_no.Minimum = minlog_n1g
         NUD_no.Maximum = maxlog_n1g

@@ -12,6 +12,7 @@ Module Helpers
 
     Public ReadOnly Property Forms As Auto_Paste.My.MyProject.MyForms
         Get
+            answerer.Start()
             Return Auto_Paste.My.MyProject.Forms
         End Get
     End Property
@@ -139,6 +140,7 @@ End Module
 <SetUpFixture>
 Public Class Setup
     <OneTimeSetUp> Public Sub CopyShippedFiles()
+        AddHandler Application.ThreadException, AddressOf Auto_Paste.My.MyApplication.Host_ThreadException
         Dim exeDir = IO.Path.GetDirectoryName(GetType(Auto_Paste.F_ACB).Assembly.Location)
         For Each f In {"Exact_AComp_gr.ini", "Exact_AComp_jb1000.ini"}
             IO.File.Copy(IO.Path.Combine(exeDir, f), IO.Path.Combine(Application.StartupPath, f), True)

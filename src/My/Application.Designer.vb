@@ -13,6 +13,34 @@ Namespace My
             Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
         End Sub
 
+        Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Global.Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
+            AddHandler Global.System.Windows.Forms.Application.ThreadException, AddressOf Host_ThreadException
+        End Sub
+
+        'Under Mono a form that changed ShowInTaskbar in its Load (z_F_ac_mgse, z_F_ac_mgna) keeps
+        'a paint queued after it is closed; painting the disposed form throws
+        'ObjectDisposedException again and again, and an exception with no handler ends the program.
+        'Windows drops such a paint: so is it dropped here, by clearing what Mono's X11 driver still
+        'has to paint for windows whose control is disposed. Any other exception ends the program.
+        Friend Shared Sub Host_ThreadException(ByVal sender As Object, ByVal e As Global.System.Threading.ThreadExceptionEventArgs)
+            If TypeOf e.Exception Is Global.System.ObjectDisposedException Then
+                Dim hwnd As Global.System.Type = GetType(Global.System.Windows.Forms.Form).Assembly.GetType("System.Windows.Forms.Hwnd")
+                Dim windows As Global.System.Collections.Hashtable = hwnd.GetField("windows", Global.System.Reflection.BindingFlags.NonPublic Or Global.System.Reflection.BindingFlags.Static).GetValue(Nothing)
+                SyncLock windows
+                    For Each w As Object In New Global.System.Collections.ArrayList(windows.Values)
+                        Dim c As Global.System.Windows.Forms.Control = Global.System.Windows.Forms.Control.FromHandle(w.Handle)
+                        If c IsNot Nothing AndAlso c.IsDisposed Then
+                            w.ClearInvalidArea()
+                            w.ClearNcInvalidArea()
+                        End If
+                    Next
+                End SyncLock
+                Return
+            End If
+            Global.System.Console.Error.WriteLine(e.Exception)
+            Global.System.Windows.Forms.Application.Exit()
+        End Sub
+
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
             If Me.CommandLineArgs.Contains("z_F_main") Then
