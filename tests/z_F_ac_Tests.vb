@@ -143,6 +143,25 @@ Public Class z_F_ac_Tests
         Assert.AreEqual(0, ac.CB_AC.Items.Count)
     End Sub
 
+    <Test> Public Sub Edit_backs_up_and_opens_the_history_in_Notepad()
+        ' A Notepad ahead of the stand-in on PATH notes the file it is given, then runs the stand-in.
+        Dim bin = Path.Combine(Path.GetTempPath(), "ap_notepad")
+        Directory.CreateDirectory(bin)
+        File.WriteAllText(Path.Combine(bin, "Notepad"), "#!/bin/sh" & vbLf & "printf %s ""$1"" > " & bin & "/opened" & vbLf & "PATH=${PATH#*:} exec Notepad ""$1""" & vbLf)
+        Process.Start("chmod", "+x " & bin & "/Notepad").WaitForExit()
+        File.Delete(Path.Combine(bin, "opened"))
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim c = Caller()
+        Enter(c.Button1, "memo")
+        Input(c.Button1).Button1.PerformClick()
+        Answer(Press("OK"), Press("OK"), Press("OK"))
+        Forms.z_F_ac_option.Button4.PerformClick()
+        Pump(3000, Function() File.Exists(Path.Combine(bin, "opened")))
+        Assert.IsTrue(File.Exists(Path.Combine(sys, "Exact_AComp_log1000.bak")))
+        ' Mono drops the backslashes of the argument; the stand-in finds the file by its pieces.
+        Assert.AreEqual(z_M_ac.RIREKI_TF.Replace("\", ""), File.ReadAllText(Path.Combine(bin, "opened")))
+    End Sub
+
     <Test> Public Sub Choosing_naming_and_creating_history_Nos()
         Dim c = Caller()
         Dim ac = Input(c.Button1)
