@@ -124,8 +124,12 @@ Module Helpers
 
     ''' <summary>Closes every form the test left open and forgets the answers not used.</summary>
     Public Sub CloseAll()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
+        ' A form's closing can show another (the option forms show the input again): close again.
+        For round = 1 To 3
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                f.Close()
+            Next
+            Pump(20)
         Next
         answers.Clear()
         Shown.Clear()
