@@ -107,7 +107,7 @@ Partial Class FM_AC
         '
         Me.CB_5.Location = New System.Drawing.Point(15, 174)
         Me.CB_5.Name = "CB_5"
-        Me.CB_5.Size = New System.Drawing.Size(250, 20)
+        Me.CB_5.Size = New System.Drawing.Size(130, 20)
         Me.CB_5.TabIndex = 8
         Me.CB_5.Text = "全角に変換"
         '
@@ -115,7 +115,7 @@ Partial Class FM_AC
         '
         Me.CB_6.Location = New System.Drawing.Point(155, 174)
         Me.CB_6.Name = "CB_6"
-        Me.CB_6.Size = New System.Drawing.Size(250, 20)
+        Me.CB_6.Size = New System.Drawing.Size(130, 20)
         Me.CB_6.TabIndex = 9
         Me.CB_6.Text = "半角に変換"
         '
@@ -123,7 +123,7 @@ Partial Class FM_AC
         '
         Me.CB_7.Location = New System.Drawing.Point(15, 198)
         Me.CB_7.Name = "CB_7"
-        Me.CB_7.Size = New System.Drawing.Size(250, 20)
+        Me.CB_7.Size = New System.Drawing.Size(130, 20)
         Me.CB_7.TabIndex = 10
         Me.CB_7.Text = "大文字に変換"
         '
@@ -131,7 +131,7 @@ Partial Class FM_AC
         '
         Me.CB_8.Location = New System.Drawing.Point(155, 198)
         Me.CB_8.Name = "CB_8"
-        Me.CB_8.Size = New System.Drawing.Size(250, 20)
+        Me.CB_8.Size = New System.Drawing.Size(130, 20)
         Me.CB_8.TabIndex = 11
         Me.CB_8.Text = "小文字に変換"
         '
