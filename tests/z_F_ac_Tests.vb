@@ -162,6 +162,20 @@ Public Class z_F_ac_Tests
         Assert.AreEqual(z_M_ac.RIREKI_TF.Replace("\", ""), File.ReadAllText(Path.Combine(bin, "opened")))
     End Sub
 
+    <Test> Public Sub With_no_history_No_recorded_a_new_one_is_created_and_becomes_current()
+        File.WriteAllText(Path.Combine(sys, "Exact_AComp_gr.ini"), "[sys]" & vbCrLf & "1000=標準" & vbCrLf)
+        Answer(Press("OK"))
+        Dim c = Caller()
+        Assert.AreEqual("履歴No.がまだ作成されていません。新規作成して下さい。", Shown(0))
+        Dim mgn = Forms.z_F_ac_mgn
+        Assert.IsTrue(mgn.Visible)
+        mgn.NUD_no.Value = 3000
+        Answer(Press("OK"))
+        mgn.B_set.PerformClick()
+        Assert.AreEqual("3000", z_M_ac.read_grn("now_gr"))
+        Assert.IsFalse(Application.OpenForms.OfType(Of z_F_ac_mgna).Any())
+    End Sub
+
     <Test> Public Sub Choosing_naming_and_creating_history_Nos()
         Dim c = Caller()
         Dim ac = Input(c.Button1)

@@ -14,14 +14,17 @@ Namespace My
         End Sub
 
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Global.Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
-            AddHandler Global.System.Windows.Forms.Application.ThreadException, AddressOf Host_ThreadException
+            If Global.System.Type.GetType("Mono.Runtime") IsNot Nothing Then
+                AddHandler Global.System.Windows.Forms.Application.ThreadException, AddressOf Host_ThreadException
+            End If
         End Sub
 
         'Under Mono a form that changed ShowInTaskbar in its Load (z_F_ac_mgse, z_F_ac_mgna) keeps
         'a paint queued after it is closed; painting the disposed form throws
         'ObjectDisposedException again and again, and an exception with no handler ends the program.
         'Windows drops such a paint: so is it dropped here, by clearing what Mono's X11 driver still
-        'has to paint for windows whose control is disposed. Any other exception ends the program.
+        'has to paint for windows whose control is disposed. Any other exception gets the dialog that
+        'Windows shows (continue or quit).
         Friend Shared Sub Host_ThreadException(ByVal sender As Object, ByVal e As Global.System.Threading.ThreadExceptionEventArgs)
             If TypeOf e.Exception Is Global.System.ObjectDisposedException Then
                 Dim hwnd As Global.System.Type = GetType(Global.System.Windows.Forms.Form).Assembly.GetType("System.Windows.Forms.Hwnd")
@@ -37,8 +40,9 @@ Namespace My
                 End SyncLock
                 Return
             End If
-            Global.System.Console.Error.WriteLine(e.Exception)
-            Global.System.Windows.Forms.Application.Exit()
+            If New Global.System.Windows.Forms.ThreadExceptionDialog(e.Exception).ShowDialog() = Global.System.Windows.Forms.DialogResult.Abort Then
+                Global.System.Windows.Forms.Application.Exit()
+            End If
         End Sub
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
