@@ -127,6 +127,7 @@ Module Helpers
         ' A form's closing can show another (the option forms show the input again): close again.
         For round = 1 To 3
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                f.Enabled = True    ' a caller waiting for its input is disabled, and won't close
                 f.Close()
             Next
             Pump(20)

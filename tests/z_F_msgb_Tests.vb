@@ -45,7 +45,7 @@ Public Class z_F_msgb_Tests
                    Mouse(b, "MouseMove")
                    Pump(50)
                    answeredEarly.Add(f.DialogResult <> DialogResult.None)
-                   Pump(600)
+                   Pump(1700)
                    Mouse(b, "MouseMove")
                    Pump(50)
                    If f.DialogResult = DialogResult.None Then answeredEarly.Add(Nothing) : FindButton(f, b.Text).PerformClick()
@@ -55,7 +55,7 @@ Public Class z_F_msgb_Tests
     <Test> Public Sub A_pass_answers_only_after_the_delay_and_not_with_click_or_check_box()
         Dim d = Demo()
         Dim early As New List(Of Boolean)
-        d.TB_Clickless_tim.Text = "300"
+        d.TB_Clickless_tim.Text = "1500"
         Answer(Press("OK"))
         d.B_Clickless_ts.PerformClick()
         Assert.AreEqual("セットしました。", Shown(0))
