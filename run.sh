@@ -10,7 +10,6 @@ gcc -shared -fPIC -o "$out/libuser32.so" stubs/win32.c -lX11
 mkdir -p "$out/stubbin"
 ln -sf "$top/stubs/cmd" "$out/stubbin/cmd.exe"
 ln -sf "$top/stubs/cmd" "$out/stubbin/Notepad"
-mkdir -p /tmp   # C:\tmp of the code
 locale -a | grep -qi '^ja_JP.sjis$' || localedef --no-warnings=ascii -f SHIFT_JIS -i ja_JP ja_JP.SJIS || true
 export LANG=ja_JP.SJIS MONO_IOMAP=all LD_PRELOAD=$out/libuser32.so
 export ComSpec=$top/stubs/cmd PATH=$out/stubbin:$PATH MONO_REGISTRY_PATH=$top/stubs/registry
