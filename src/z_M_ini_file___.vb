@@ -26,8 +26,7 @@ Module z_M_ini_file暗号化
         Dim ict As ICryptoTransform = desencrypt.CreateEncryptor()
         cryptostream = New CryptoStream(fsOutput, ict,
                                         CryptoStreamMode.Write)
-        ini_data = sKey + ",reserved1,reserved2" + System.Environment.NewLine + ini_data
-        ic_da = System.Text.Encoding.GetEncoding(65001).GetBytes(ini_data)
+        ic_da = System.Text.Encoding.GetEncoding(65001).GetBytes(sKey + ",reserved1,reserved2" + System.Environment.NewLine + ini_data)
         ' 暗号化されたデータを書き込む 
         cryptostream.Write(ic_da, 0, ic_da.Length)
         ' すべてのデータが書き込まれるように，_ 

@@ -80,12 +80,17 @@ Public Class z_F_main_Tests
         Assert.AreEqual("True", Shown(5))
         Assert.AreEqual("blue", h.L_sn.Text)
         Assert.That(File.ReadAllBytes(Path.Combine(StartupPath, "AutoPaste_dec.ini")), Has.No.Member(AscW("b"c)))
+        ' The key line goes into the file only, not into the values.
+        Answer(Press("OK"), Press("OK"))
+        h.Button4.PerformClick()
+        h.Button2.PerformClick()
+        Assert.AreEqual("color=blue" & Environment.NewLine, Shown(7))
 
         z_M_hensu_ini.ini_data = "x=1" & Environment.NewLine
         z_M_ini_file暗号化.EncryptFile_b(Path.Combine(StartupPath, "AutoPaste_dec.ini"), "OTHER_KEY")
         Answer(Press("OK"))
         h.Button5.PerformClick()
-        Assert.AreEqual("パスワードが違います。", Shown(6))
+        Assert.AreEqual("パスワードが違います。", Shown(8))
     End Sub
 
     <Test> Public Sub Passing_over_close_closes_the_menu()
