@@ -99,6 +99,7 @@ Public Class z_F_dos
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        dos_dm_o.Clear()
         dos_dm_o.Add("dir c:\")
         dos_dm_o.Add("dir c:\tmp")
         '↑複数行実行に関しては、文字列配列を使い実行する。内部で一行ずつ実行されるが、テキストでは複数行である。

@@ -20,10 +20,12 @@ Public Class z_F_dos_Tests
         Assert.That(Shown(0), Does.Contain("[tmp]").And.Contain("のディレクトリ"))
     End Sub
 
-    <Test> Public Sub Two_dir_commands_through_standard_input()
-        Answer(Press("OK"))
+    <Test> Public Sub Two_dir_commands_through_standard_input_at_each_click()
+        Answer(Press("OK"), Press("OK"))
         Dos().Button4.PerformClick()
-        Assert.That(Shown(0), Does.Contain("c:\ のディレクトリ").And.Contain("c:\tmp のディレクトリ"))
+        Forms.z_F_dos.Button4.PerformClick()
+        Assert.That(Shown(1), Does.Contain("c:\ のディレクトリ").And.Contain("c:\tmp のディレクトリ"))
+        Assert.AreEqual(2, Split(Shown(1), "のディレクトリ").Length - 1)
     End Sub
 
     <Test> Public Sub Xcopy_and_a_batch_file_copy_the_files()
