@@ -34,10 +34,8 @@ sub_e:
         'ここで確定
         On Error GoTo sub_e
 
-        ' Runs before the selection check, so it runs even when nothing is selected.
-        clear_ac(False)
-
         If LB_grname.SelectedItem <> "" Then
+            clear_ac(False)
             ' The first four characters are the number padded by lb_add. For example "  12 : name"
             ' gives "  12", and Integer.Parse accepts the leading spaces, giving 12.
             Dim ss As String = Strings.Left(LB_grname.SelectedItem, 4)

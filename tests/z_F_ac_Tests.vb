@@ -176,6 +176,21 @@ Public Class z_F_ac_Tests
         Assert.IsFalse(Application.OpenForms.OfType(Of z_F_ac_mgna).Any())
     End Sub
 
+    <Test> Public Sub Choosing_with_no_No_picked_keeps_the_history()
+        Dim c = Caller()
+        Enter(c.Button1, "one")
+        Enter(c.Button1, "two")
+        Dim ac = Input(c.Button1)
+        ac.B_gr_n.PerformClick()
+        Pump(300)
+        Forms.z_F_ac_mgse.B_save.PerformClick()
+        Pump(300, Function() ac.Visible)
+        ac.CB_AC.Text = "three"
+        ac.B_ac_set.PerformClick()
+        Pump(1000, Function() c.Enabled)
+        Assert.AreEqual({"three", "two", "one"}, History())
+    End Sub
+
     <Test> Public Sub Choosing_naming_and_creating_history_Nos()
         Dim c = Caller()
         Dim ac = Input(c.Button1)
