@@ -374,6 +374,7 @@ Public Class F_ACB
 
     Private Sub B_stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_stop.Click
         start_f = False
+        T_handle.Enabled = False
     End Sub
 
 

@@ -111,6 +111,20 @@ Public Class F_ACB_Tests
         Assert.IsFalse(f.start_f)
     End Sub
 
+    <Test> Public Sub Stop_before_any_paste_ends_the_run()
+        Clipboard.SetText("a" & vbCrLf & "b")
+        Dim f = Open()
+        Answer(Press("OK"))
+        f.B_start.PerformClick()
+        f.B_stop.PerformClick()
+        Dim other As New Form With {.Text = "other"}
+        other.Show()
+        Cursor.Position = other.PointToScreen(New Drawing.Point(5, 5))
+        Pump(500)
+        other.Close()
+        Assert.IsFalse(f.start_f)
+    End Sub
+
     <Test> Public Sub Without_auto_advance_the_same_line_stays()
         Clipboard.SetText("a" & vbCrLf & "b")
         Dim f = Open()
