@@ -263,7 +263,8 @@ static int keysym_down(Display *d, const char *keys, KeySym sym)
     return kc && (keys[kc / 8] & (1 << (kc % 8)));
 }
 
-/* High bit set while the key is down. The code passes Keys.ControlKey, Keys.ShiftKey, Keys.Alt. */
+/* High bit set while the key is down. Only virtual-key codes: Keys.ShiftKey, Keys.ControlKey,
+ * Keys.Menu. Any other value, such as the modifier flag Keys.Alt (&H40000), gives 0, as on Windows. */
 int16_t GetAsyncKeyState(int32_t vk)
 {
     Display *d = dpy();
@@ -273,7 +274,7 @@ int16_t GetAsyncKeyState(int32_t vk)
     switch (vk) {
     case 0x10: a = XK_Shift_L; b = XK_Shift_R; break;          /* Keys.ShiftKey */
     case 0x11: a = XK_Control_L; b = XK_Control_R; break;      /* Keys.ControlKey */
-    case 0x12: case 0x40000: a = XK_Alt_L; b = XK_Alt_R; break; /* Keys.Menu, Keys.Alt */
+    case 0x12: a = XK_Alt_L; b = XK_Alt_R; break;              /* Keys.Menu */
     default: return 0;
     }
     XQueryKeymap(d, keys);
