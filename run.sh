@@ -15,9 +15,12 @@ export LANG=ja_JP.SJIS MONO_IOMAP=all LD_PRELOAD=$out/libuser32.so
 export ComSpec=$top/stubs/cmd PATH=$out/stubbin:$PATH MONO_REGISTRY_PATH=$top/stubs/registry
 if [ -z "$DISPLAY" ]; then
   Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-  trap "kill $! 2>/dev/null" EXIT
+  pids=$!
   export DISPLAY=:99
   sleep 1
+  # A window manager, so that Activated fires and only a click moves the focus, as on Windows.
+  if [ "$1" = start ]; then openbox >/dev/null 2>&1 & pids="$! $pids"; fi
+  trap "kill $pids 2>/dev/null" EXIT
 fi
 case "$1" in
   test)
