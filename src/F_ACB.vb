@@ -113,6 +113,7 @@ Public Class F_ACB
             If System.Windows.Forms.Clipboard.GetText = "" Then
                 Label1.Text = "クリップボードにデータがありません。"
                 LB_cb.Items.Clear()
+                z_M_main.lb_icount = 0
             Else
                 Label1.Text = ""
             End If
@@ -257,7 +258,7 @@ Public Class F_ACB
         System.Threading.Thread.Sleep(10)    'm秒待機
 
 
-        SendKeys.Send("^v")
+        SendKeys.SendWait("^v")
 
         ' The clipboard is loaded with the following line now, so the next pass pastes it.
         ' Example: lb_icount 3, lb_selno moves 2 to 3, 3 >= 4 fails, and the clipboard is emptied,
@@ -303,6 +304,8 @@ Public Class F_ACB
 
     'クリップボードのリストをクリックした時、そのテキストをクリップボードに送る
     Private Sub LB_cb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB_cb.SelectedIndexChanged
+        ' Clearing the list selects -1, which has no line.
+        If LB_cb.SelectedIndex = -1 Then Exit Sub
         z_M_main.lb_selno = LB_cb.SelectedIndex
         System.Threading.Thread.Sleep(10)
         System.Windows.Forms.Clipboard.SetDataObject(z_M_main.c_data(z_M_main.lb_selno), True)
@@ -384,8 +387,8 @@ Public Class F_ACB
 
     Private Sub B_start_Click(sender As Object, e As EventArgs) Handles B_start.Click
 
-        ' SelectedIndex is never equal to Items.Count, so every start selects the first line.
-        If (LB_cb.SelectedIndex = LB_cb.Items.Count) = False Then
+        ' SelectedIndex is never equal to Items.Count, so every start with lines selects the first.
+        If LB_cb.Items.Count > 0 And (LB_cb.SelectedIndex = LB_cb.Items.Count) = False Then
             LB_cb.SelectedIndex = 0
         End If
 

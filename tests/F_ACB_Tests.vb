@@ -33,6 +33,15 @@ Public Class F_ACB_Tests
         Clipboard.Clear()
         Pump(100)
         Assert.AreEqual("クリップボードにデータがありません。", f.Label1.Text)
+        ' Start with no lines asks for the window all the same.
+        Answer(Press("OK"))
+        f.B_start.PerformClick()
+        Assert.That(Shown(0), Does.Contain("ウィンドウをクリック"))
+        f.CB_inc.Checked = True
+        f.start_f = True
+        f.T_mouse_leave_f = True
+        Mouse(f.B_past, "MouseEnter")
+        Assert.AreEqual("", Clipboard.GetText())
     End Sub
 
     <Test> Public Sub A_fdata_file_is_listed_chosen_stored_and_read_again()
@@ -95,6 +104,7 @@ Public Class F_ACB_Tests
         Pump(300)
         Assert.AreEqual(1, f.LB_cb.SelectedIndex)
         Assert.AreEqual("b", Clipboard.GetText())
+        Assert.AreEqual("a", box.Text)
 
         ' Entering again without a leave tick does nothing.
         Mouse(f.B_past, "MouseEnter")
