@@ -91,8 +91,9 @@ Public Class z_F_hensu_ini
         If TB_sk.Text = "" Then
             Exit Sub
         End If
-        MsgBox(data_serch(TB_sk.Text.ToLower, data_n))
-        L_sn.Text = ini_datah(data_n, 1)
+        Dim found As Boolean = data_serch(TB_sk.Text.ToLower, data_n)
+        MsgBox(found)
+        L_sn.Text = IIf(found, ini_datah(data_n, 1), "")
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click

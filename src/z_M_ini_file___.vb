@@ -10,6 +10,7 @@ Module z_M_ini_file暗号化
     Public Sub EncryptFile_b(ByVal sOutputFilename As String, ByVal sKey As String)
 
         On Error GoTo e_ho
+        enc_ok = False
         Dim fsOutput As New FileStream(sOutputFilename, FileMode.Create, FileAccess.Write)
         Dim desencrypt As DESCryptoServiceProvider
         Dim cryptostream As CryptoStream
@@ -17,7 +18,6 @@ Module z_M_ini_file暗号化
 
         'DESCryptoServiceProviderオブジェクトの作成 
         desencrypt = New DESCryptoServiceProvider()
-        enc_ok = False
 
         ' 暗号化に使用する鍵を設定 
         desencrypt.Key = System.Text.ASCIIEncoding.ASCII.GetBytes(sKey_or)
@@ -106,6 +106,7 @@ e_ho:
 e_ho:
         On Error Resume Next
         Debug.Print("Error! DecryptFile")
+        fsread.Close()
         EC_da = ""
     End Sub
 
