@@ -52,11 +52,12 @@ Public Class z_F_dos
             Case 4
                 id = Shell(CStr(cmd), AppWinStyle.MinimizedNoFocus, tf, tout)
             Case 5
-                id = Shell(CStr(cmd), AppWinStyle.MinimizedNoFocus, tf, tout)
+                id = Shell(CStr(cmd), AppWinStyle.NormalNoFocus, tf, tout)
             Case 6
-                id = Shell(CStr(cmd), AppWinStyle.NormalFocus, tf, tout)
+                id = Shell(CStr(cmd), AppWinStyle.MinimizedFocus, tf, tout)
         End Select
-        If id = 0 Then MsgBox("エラーしました。")
+        ' With tf True, Shell gives 0 when the batch ended within tout, which is no error.
+        If id = 0 And (Not tf Or aws < 1 Or aws > 6) Then MsgBox("エラーしました。")
         Return ret
     End Function
 
@@ -96,6 +97,7 @@ Public Class z_F_dos
         Debug.Print(dos_stdout)
         MsgBox(dos_stdout)
         p.WaitForExit()
+        p.Close()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click

@@ -41,6 +41,9 @@ Public Class z_F_dos_Tests
         Forms.z_F_dos.Button1.PerformClick()
         Pump(5000, Function() File.Exists("/tmp/ap_dos/dst.txt"))
         Assert.AreEqual("x", File.ReadAllText("/tmp/ap_dos/dst.txt"))
+        ' A batch that ends within the wait is no error.
+        Forms.z_F_dos.dos_bat_exe("C:\tmp\test.bat", 2, True, 5000)
+        Assert.That(Shown, Has.None.Contains("エラー"))
     End Sub
 
     <Test> Public Sub Inst_ap_finds_the_x86_runtime_in_the_registry()
