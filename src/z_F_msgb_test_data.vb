@@ -424,7 +424,8 @@ Public Class z_F_msgb_test_data
             puti("TB_Clickless_tim", TB_Clickless_tim.Text)
 
 
-            ' This path sets neither Etitle_n nor Eb_num before showing the message.
+            ' An OK-only notice; the title para_clear left empty gives the default one.
+            Eb_num = 1
             Emsg_t = "セットしました。"
             Exact_msgbox()
         End If

@@ -26,6 +26,7 @@ Module z_M_msgb
         Emsg_t = msg_d
         Eb_num = pb_n
         Eb_cb1 = cb_f
+        Exact_mbs = nm_f
         Exact_cll = cl_f
         Eb_tim = time_D
         Eb_n1 = pb1n
@@ -40,6 +41,7 @@ Module z_M_msgb
         On Error GoTo e_ho
 
         Eb_num_r = 0
+        Exact_msg = 0
 
         If Exact_mbs = False Then
             Dim z_F14_r As New z_F_msgb
@@ -53,6 +55,7 @@ Module z_M_msgb
                     Exact_msg = 3
                 Case Else  '何もしない
             End Select
+            z_F14_r.Dispose()
         Else
             nomal_msgbox()
         End If
