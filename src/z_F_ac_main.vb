@@ -142,6 +142,8 @@ ERR_Detail:
         If CB_AC.Text = "" Then
             If INI_D(10) Then
                 BT_OK.BackColor = Color.Red
+                Application.DoEvents()
+                System.Threading.Thread.Sleep(500)
             End If
             If INI_D(10) Then
                 BT_OK.BackColor = Color.FromKnownColor(System.Drawing.KnownColor.Control)
@@ -232,13 +234,13 @@ ERR_Detail:
         If excel_putm = True Then
             Dim iProcs() As System.Diagnostics.Process
             ' Only the first EXCEL process found is activated. The sleeps give it time to take
-            ' focus, and "{enter}" commits the cell. SendKeys reads + ^ % ~ and braces in the text
-            ' as key codes.
+            ' focus, and "{enter}" commits the cell. + ^ % ~ ( ) [ ] and braces in the text go in
+            ' braces, so that SendKeys types them rather than reading them as key codes.
             iProcs = System.Diagnostics.Process.GetProcessesByName("EXCEL")
             If 0 < iProcs.Length Then
                 AppActivate(iProcs(0).Id)
                 System.Threading.Thread.Sleep(50)
-                System.Windows.Forms.SendKeys.SendWait(CB_AC.Text)
+                System.Windows.Forms.SendKeys.SendWait(System.Text.RegularExpressions.Regex.Replace(CB_AC.Text, "[+^%~(){}\[\]]", "{$0}"))
                 System.Threading.Thread.Sleep(50)
                 System.Windows.Forms.SendKeys.SendWait("{enter}")
 

@@ -99,7 +99,7 @@ ERR_CLEARF:
 
         If System.IO.File.Exists(RIREKI_TF) = True Then
             Dim i As Integer
-            Dim sr As New System.IO.StreamReader(RIREKI_TF, System.Text.Encoding.Default)
+            Dim sr As New System.IO.StreamReader(RIREKI_TF, System.Text.Encoding.GetEncoding(932))
             For i = (INI_D(1) - 1) To 0 Step -1
                 RIREKI_D(i) = sr.ReadLine()
             Next
@@ -153,7 +153,7 @@ ERR_SORT:
         Next
 
         sw.Close()
-        RIREKI_NN = i - 1
+        Call NN_make()
         Exit Sub
 ERR_WRITE:
         Debug.Print("Error! RIREKI_WRITE")
@@ -324,7 +324,7 @@ ERR_INI_WRITE:
         Path = sys_path_ac + "\Exact_AComp" + CStr(gr_n) + ".ini"
 
         If System.IO.File.Exists(Path) = True Then
-            Dim str As New System.IO.StreamReader(Path, System.Text.Encoding.Default)
+            Dim str As New System.IO.StreamReader(Path, System.Text.Encoding.GetEncoding(932))
             ' Read in the same order INI_WRITE writes. A shorter file leaves the trailing entries
             ' Nothing.
             For i = 0 To (20)
