@@ -49,7 +49,9 @@ Module z_M_ap_chk
 
             End If
 
+            rKey.Close()
         Next
+        rgeKey.Close()
 
         If c = True Then
             inst_ap = True
