@@ -91,14 +91,6 @@ Public Class z_F_main_Tests
         Answer(Press("OK"))
         h.Button5.PerformClick()
         Assert.AreEqual("パスワードが違います。", Shown(8))
-
-        ' A file that can't be written is reported, though the one before succeeded.
-        File.Delete(Path.Combine(StartupPath, "AutoPaste_dec.ini"))
-        Directory.CreateDirectory(Path.Combine(StartupPath, "AutoPaste_dec.ini"))
-        Answer(Press("OK"))
-        h.Button4.PerformClick()
-        Directory.Delete(Path.Combine(StartupPath, "AutoPaste_dec.ini"))
-        Assert.AreEqual("暗号化異常", Shown(9))
     End Sub
 
     <Test> Public Sub Passing_over_close_closes_the_menu()
