@@ -308,11 +308,11 @@ Err_Hand:
             T_mouse_waite.Interval = 1
         Else
             If z_M_msgb.Eb_tim = 0 Then
-                T_mouse_waite.Interval = 1000
-            ElseIf z_M_msgb.Eb_tim > 5000 Then
-                T_mouse_waite.Interval = 5000
-            ElseIf z_M_msgb.Eb_tim < 50 Then
-                T_mouse_waite.Interval = 50
+                T_mouse_waite.Interval = z_M_msgb.Eb_timd
+            ElseIf z_M_msgb.Eb_tim > z_M_msgb.Eb_tim_max Then
+                T_mouse_waite.Interval = z_M_msgb.Eb_tim_max
+            ElseIf z_M_msgb.Eb_tim < z_M_msgb.Eb_tim_min Then
+                T_mouse_waite.Interval = z_M_msgb.Eb_tim_min
             Else
                 T_mouse_waite.Interval = z_M_msgb.Eb_tim
             End If
