@@ -143,8 +143,6 @@ sub_e:
     Private Sub LB_grname_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles LB_grname.SelectedIndexChanged
         On Error GoTo sub_e
 
-        Dim idx As Integer = LB_grname.SelectedIndex
-
         ' With no selection the index is -1, so the error jumps to sub_e and TB_sel keeps its
         ' text.
         TB_sel.Text = gno_d_tmp(LB_grname.SelectedIndex)

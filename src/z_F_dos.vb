@@ -37,28 +37,27 @@ Public Class z_F_dos
 
     Public Function dos_bat_exe(ByVal cmd_t As String, ByVal aws As Integer, ByVal tf As Boolean, ByVal tout As Integer) As Object
         ' The path is quoted so spaces in it survive.
-        Dim cmd As Object = "cmd.exe /c """ & cmd_t & """"
-        Dim ret As Object = Nothing
+        Dim cmd As String = "cmd.exe /c """ & cmd_t & """"
         Dim id As Integer
         ' An aws outside 1 to 6 starts nothing and leaves id at 0.
         Select Case aws
             Case 1
                 ' With tf True, Shell waits at most tout milliseconds; Button1 passes 10.
-                id = Shell(CStr(cmd), AppWinStyle.Hide, tf, tout)
+                id = Shell(cmd, AppWinStyle.Hide, tf, tout)
             Case 2
-                id = Shell(CStr(cmd), AppWinStyle.NormalFocus, tf, tout)
+                id = Shell(cmd, AppWinStyle.NormalFocus, tf, tout)
             Case 3
-                id = Shell(CStr(cmd), AppWinStyle.MaximizedFocus, tf, tout)
+                id = Shell(cmd, AppWinStyle.MaximizedFocus, tf, tout)
             Case 4
-                id = Shell(CStr(cmd), AppWinStyle.MinimizedNoFocus, tf, tout)
+                id = Shell(cmd, AppWinStyle.MinimizedNoFocus, tf, tout)
             Case 5
-                id = Shell(CStr(cmd), AppWinStyle.NormalNoFocus, tf, tout)
+                id = Shell(cmd, AppWinStyle.NormalNoFocus, tf, tout)
             Case 6
-                id = Shell(CStr(cmd), AppWinStyle.MinimizedFocus, tf, tout)
+                id = Shell(cmd, AppWinStyle.MinimizedFocus, tf, tout)
         End Select
         ' With tf True, Shell gives 0 when the batch ended within tout, which is no error.
         If id = 0 And (Not tf Or aws < 1 Or aws > 6) Then MsgBox("エラーしました。")
-        Return ret
+        Return Nothing
     End Function
 
     Public batch_path As String = Application.StartupPath & "\batch.bat" 'この場所で作成すると、vbプロジェクトの参照が更新されて、バッチ変更によるコンパイルが実行されてしまうので、注意。

@@ -15,7 +15,7 @@ Public Class z_F_msgb
         Dim Mwaite_z As Integer = 50
 
         ' Each comma becomes a line break. An empty message still gives one empty piece.
-        Emsg_s = z_M_msgb.Emsg_t.Split(CChar(","))
+        Emsg_s = z_M_msgb.Emsg_t.Split(","c)
 
         Dim Emsg_r As String = vbNullString
         Dim Emsg_i As Integer
@@ -433,7 +433,7 @@ Err_Hand:
         Dim txt_ent_coun As Integer
         Dim setueo_z As StringReader = New StringReader(txt_data)
         While setueo_z.Peek() > -1
-            Dim line As String = setueo_z.ReadLine()
+            setueo_z.ReadLine()
             txt_ent_coun += 1
         End While
         txt_ent_count = txt_ent_coun

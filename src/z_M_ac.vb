@@ -327,7 +327,7 @@ ERR_INI_WRITE:
             Dim str As New System.IO.StreamReader(Path, System.Text.Encoding.GetEncoding(932))
             ' Read in the same order INI_WRITE writes. A shorter file leaves the trailing entries
             ' Nothing.
-            For i = 0 To (20)
+            For i = 0 To 20
                 INI_D(i) = str.ReadLine()
             Next
             str.Close()
@@ -531,7 +531,7 @@ ERR_AUTO:
         Dim kn As String
         Dim i As Integer
         For i = 0 To UBound(fs)
-            kn = System.IO.Path.GetFileNameWithoutExtension((fs(i)))
+            kn = System.IO.Path.GetFileNameWithoutExtension(fs(i))
             ' "Exact_AComp_jb" is 14 characters, so the group number starts at 15:
             ' Exact_AComp_jb1000 gives 1000.
             gno_get(i) = Mid(kn, 15, Len(kn))
@@ -564,7 +564,7 @@ ERR_GRN_READ:
     Public Function rireki_check(ByVal chk_d As String)
         Dim i As Integer
         On Error GoTo ERR_RRKCHECK
-        Dim ret As Object
+        Dim ret As Boolean
         ret = False
 
 

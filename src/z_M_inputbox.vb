@@ -17,7 +17,6 @@ Module z_M_inputbox
         Else
             cancel_f = True
         End If
-        Return (ei_msgo)
-        Dim ua As String
+        Return ei_msgo
     End Function
 End Module

@@ -45,8 +45,7 @@ Module z_M_msgb
 
         If Exact_mbs = False Then
             Dim z_F14_r As New z_F_msgb
-            Dim Result_e As Object = z_F14_r.ShowDialog()
-            Select Case Result_e
+            Select Case z_F14_r.ShowDialog()
                 Case DialogResult.OK
                     Exact_msg = 1
                 Case DialogResult.No

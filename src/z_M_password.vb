@@ -12,7 +12,7 @@ Module z_M_password
         Dim p_ori_pw As String = "123"
         Dim new_pw As String
 
-        MsgBox(("現在のパスワードは　[" & p_ori_pw & "]　が入っているものとして開始します。。"))
+        MsgBox("現在のパスワードは　[" & p_ori_pw & "]　が入っているものとして開始します。。")
         If passw_set_function(p_ori_pw, new_pw) = True Then
             p_ori_pw = new_pw
             MsgBox("[" & p_ori_pw & "]")
@@ -33,7 +33,7 @@ e_ho:
 
         Dim p_ori_pw As String = "abc"
 
-        MsgBox(("現在のパスワードは　[" & p_ori_pw & "]　が入っているものとしてチェックします。"))
+        MsgBox("現在のパスワードは　[" & p_ori_pw & "]　が入っているものとしてチェックします。")
         If passw_chk_function(p_ori_pw) = True Then
             Exit Sub
         Else
@@ -52,7 +52,7 @@ e_ho:
         Dim p_ori_pw As String = "123"
         Dim new_pw As String
 
-        MsgBox(("現在のパスワードは　[" & p_ori_pw & "]　が入っているものとして開始します。。"))
+        MsgBox("現在のパスワードは　[" & p_ori_pw & "]　が入っているものとして開始します。。")
         If passw_cha_function(p_ori_pw, new_pw) = True Then
             p_ori_pw = new_pw
             MsgBox("[" & p_ori_pw & "]")
