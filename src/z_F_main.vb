@@ -6,14 +6,14 @@ Public Class z_F_main
         ' same as empty input.
         Dim input As String = InputBox("パスを入力して下さい。")
 
-        Dim flg3 As Boolean
-        Dim flg4 As Boolean
+        Dim chk_f As Boolean
+        Dim chk_y As Boolean
         ' chk_kbn is never assigned here, so dara_chk always receives 0 on entry.
         Dim chk_kbn As Integer
 
-        MsgBox(dara_chk(input, chk_kbn, flg3, flg4))
-        MsgBox("フォルダがあるか＝" & flg3)
-        MsgBox("￥があるか＝" & flg4)
+        MsgBox(dara_chk(input, chk_kbn, chk_f, chk_y))
+        MsgBox("フォルダがあるか＝" & chk_f)
+        MsgBox("￥があるか＝" & chk_y)
 
     End Sub
 
@@ -98,15 +98,15 @@ Public Class z_F_main
     End Sub
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        Dim zkanten As Boolean
+        Dim cancel_f As Boolean
 
         Dim imsg As String = "Exact Input Box　のテストです。" & Environment.NewLine & _
            "単に入力した文字が帰って来ます。"
 
-        Call exact_inputbox(imsg, "初期表示データ", 3, zkanten)
+        Call exact_inputbox(imsg, "初期表示データ", 3, cancel_f)
 
-        ' A True zkanten means the box was cancelled; only otherwise is ei_msgo shown.
-        If zkanten = True Then
+        ' A True cancel_f means the box was cancelled; only otherwise is ei_msgo shown.
+        If cancel_f = True Then
             MsgBox("キャンセルされました。")
         Else
             MsgBox(ei_msgo)

@@ -5,7 +5,7 @@ Public Class z_F_msgb
                               Handles Me.Load
         On Error GoTo Err_Hand
 
-        Dim Wait_time_default As Integer = 9
+        Dim Moji_px As Integer = 9
         Dim Emsg_s() As String
         Dim Emsg_w As Integer = 300
         Dim Emsg_h As Integer = 10000
@@ -63,7 +63,7 @@ Public Class z_F_msgb
         z_M_msgb.h1_size = CSA_SD_b.Height
 
         'メッセージの設定
-        Emsg_i = Int(Emsg_w / Wait_time_default)
+        Emsg_i = Int(Emsg_w / Moji_px)
         L_msg.MaximumSize = New System.Drawing.Size(Emsg_w, Emsg_h)
 
         Emsg_b = z_VBStrings1.LenB(z_M_msgb.Emsg_t)
@@ -71,11 +71,11 @@ Public Class z_F_msgb
         ' Under 66 units the width is length x 9, so 20 gives 180. Longer text uses the longest
         ' comma piece x 6.3, so 80 gives 504.
         If Emsg_b < (Emsg_i * 2) Then
-            L_msg.Width = Emsg_b * Wait_time_default
+            L_msg.Width = Emsg_b * Moji_px
 
         Else
             Emsg_n = moji_m(Emsg_s, Emsg_i)
-            L_msg.Width = Emsg_n * (Wait_time_default * 0.7)
+            L_msg.Width = Emsg_n * (Moji_px * 0.7)
         End If
 
 
@@ -117,12 +117,12 @@ Public Class z_F_msgb
 
         '高さの取得
         If Emsg_i > Emsg_b And UBound(Emsg_s) = 0 Then
-            L_msg.Height = (Emsg_n + 2) * Wait_time_default
+            L_msg.Height = (Emsg_n + 2) * Moji_px
         Else
             If UBound(Emsg_s) = 0 Then
-                L_msg.Height = (Etxt_ent_count + Int(Emsg_b / Emsg_i) + 1) * Wait_time_default
+                L_msg.Height = (Etxt_ent_count + Int(Emsg_b / Emsg_i) + 1) * Moji_px
             Else
-                L_msg.Height = (Etxt_ent_count + Emsg_n + UBound(Emsg_s) + 1) * Wait_time_default
+                L_msg.Height = (Etxt_ent_count + Emsg_n + UBound(Emsg_s) + 1) * Moji_px
             End If
         End If
 

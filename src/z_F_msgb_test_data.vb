@@ -382,35 +382,32 @@ Public Class z_F_msgb_test_data
     ''' This runs on uncheck as well as check, so Eb_pos takes the number of whichever radio handler
     ''' ran last. The stored value is the radio's current Checked state, not always True.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_hu.CheckedChanged
+    Private Sub RB_Clickless_hu_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_hu.CheckedChanged
         Eb_pos = 1
         puti("RB_Clickless_hu", RB_Clickless_hu.Checked)
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_hs.CheckedChanged
+    Private Sub RB_Clickless_hs_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_hs.CheckedChanged
         Eb_pos = 2
         puti("RB_Clickless_hs", RB_Clickless_hs.Checked)
     End Sub
 
-    Private Sub RadioButton3_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_mu.CheckedChanged
+    Private Sub RB_Clickless_mu_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_mu.CheckedChanged
         Eb_pos = 3
         puti("RB_Clickless_mu", RB_Clickless_mu.Checked)
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_ms.CheckedChanged
+    Private Sub RB_Clickless_ms_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_ms.CheckedChanged
         Eb_pos = 4
         puti("RB_Clickless_ms", RB_Clickless_ms.Checked)
     End Sub
 
-    Private Sub RadioButton5_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_c.CheckedChanged
+    Private Sub RB_Clickless_c_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Clickless_c.CheckedChanged
         Eb_pos = 0
         puti("RB_Clickless_c", RB_Clickless_c.Checked)
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handler belongs to the set button B_Clickless_ts, not Button14.
-    ''' </summary>
-    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles B_Clickless_ts.Click
+    Private Sub B_Clickless_ts_Click(sender As Object, e As EventArgs) Handles B_Clickless_ts.Click
         Dim tim As Integer
         ' Empty or non-integer text does nothing and shows no message. Eb_tim and the stored
         ' setting keep their old values.
@@ -527,7 +524,7 @@ Public Class z_F_msgb_test_data
 
     End Sub
 
-    Private Sub Button14_Click_1(sender As Object, e As EventArgs) Handles Button14.Click
+    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         B14()
     End Sub
 
